@@ -318,7 +318,7 @@ AAAAAAAAAAAA:
         Me.Close()
     End Sub
 
-    Private Sub 新規追加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新規追加AToolStripMenuItem.Click
+    Private Sub 新規追加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新規追加AToolStripMenuItem.Click, 新規作成AToolStripMenuItem.Click
         Me.ToolStripStatusLabel1.Text = ""
 
         ' The edit dialog reads and returns its values through addExecMode, addExecName and
@@ -357,7 +357,7 @@ AAAAAAAAAAAA:
 
     End Sub
 
-    Private Sub 修正EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修正EToolStripMenuItem.Click
+    Private Sub 修正EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修正EToolStripMenuItem.Click, 修正EToolStripMenuItem1.Click
         Me.ToolStripStatusLabel1.Text = ""
         If Me.ListView1.Items.Count = 0 Then Exit Sub
         addExecMode = "edit"
@@ -399,7 +399,7 @@ AAAAAAAAAAAA:
 
     End Sub
 
-    Private Sub 削除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 削除DToolStripMenuItem.Click
+    Private Sub 削除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 削除DToolStripMenuItem.Click, 削除DToolStripMenuItem1.Click
         Dim sgx As Integer
 
 
@@ -444,7 +444,7 @@ AAAAAAAAAAAA:
 
     End Sub
 
-    Private Sub 検索FToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 検索FToolStripMenuItem.Click
+    Private Sub 検索FToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 検索FToolStripMenuItem.Click, 検索FToolStripMenuItem1.Click
         Dim aDlg As New frmAddSearch
         aDlg.ShowDialog(Me)
 

@@ -6,31 +6,13 @@ Public Class frmOption
         optAddressEdit = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "AddressEdit", "")
         optSubjectEdit = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectEdit", "")
         optSubjectType = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectType", "")
-        ' Registry value names are case-insensitive, so this reads the value written as
-        ' "SubjectByte".
-        optSubjectByte = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "Subjectbyte", "")
+        optSubjectByte = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectByte", "")
         optFolderGene = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderGene", "")
         optFolderPath = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderPath", "")
     End Sub
 
     Private Sub frmOption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        optAddressEdit = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "AddressEdit", "")
-        optSubjectEdit = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectEdit", "")
-        optSubjectType = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectType", "")
-        optSubjectByte = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "Subjectbyte", "")
-        optFolderGene = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderGene", "")
-        optFolderPath = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderPath", "")
-
-        ' btnDo_Click always stores "1" or "0" here, so an empty value means nothing has been
-        ' saved yet, and every option takes its default.
-        If optAddressEdit = "" Then
-            optAddressEdit = "1"
-            optSubjectEdit = "1"
-            optSubjectType = "2"
-            optSubjectByte = "10"
-            optFolderGene = "1"
-            optFolderPath = ""
-        End If
+        Call OptionLoad()
 
         If optAddressEdit = "1" Then
             AddressEdit.Checked = True
@@ -156,18 +138,7 @@ Public Class frmOption
         SaveSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderPath", txtFolderPath.Text)
 
 
-        ' Not binds tighter than Or. With auto-generation on, "C:\Out" becomes "C:\Out\VMGtoEML2"
-        ' and "C:\" becomes "C:\VMGtoEML2".
-        If Not FolderGene.Checked Or txtFolderPath.Text = "" Then
-            frm1.Txt_output.Text = txtFolderPath.Text
-        Else
-            If Right(txtFolderPath.Text, 1) = "\" Then
-                frm1.Txt_output.Text = txtFolderPath.Text & "VMGtoEML2"
-            Else
-                frm1.Txt_output.Text = txtFolderPath.Text & "\" & "VMGtoEML2"
-            End If
-
-        End If
+        frm1.Txt_output.Text = OutputFolderGet(FolderGene.Checked, txtFolderPath.Text)
 
     End Sub
 

@@ -30,6 +30,50 @@ Module mGlobal
     Public optFolderGene As String
     Public optFolderPath As String
 
+    Public frmAdd As frmAddEdit
+    Public addExecMode As String
+    Public addExecName As String
+    Public addExecAddress As String
+
+    ''' <summary>
+    ''' 保存されたオプションを読み込む。何も保存されていない時は既定値にする
+    ''' </summary>
+    Public Sub OptionLoad()
+        optAddressEdit = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "AddressEdit", "")
+        optSubjectEdit = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectEdit", "")
+        optSubjectType = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectType", "")
+        optSubjectByte = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectByte", "")
+        optFolderGene = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderGene", "")
+        optFolderPath = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderPath", "")
+
+        ' btnDo_Click always stores "1" or "0" here, so an empty value means nothing has been
+        ' saved yet, and every option takes its default.
+        If optAddressEdit = "" Then
+            optAddressEdit = "1"
+            optSubjectEdit = "1"
+            optSubjectType = "2"
+            optSubjectByte = "10"
+            optFolderGene = "1"
+            optFolderPath = ""
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 出力先フォルダを求める
+    ''' </summary>
+    ''' <param name="folderGene">実行時にフォルダを自動生成するか</param>
+    ''' <param name="folderPath">固定した出力先フォルダ</param>
+    Public Function OutputFolderGet(ByVal folderGene As Boolean, ByVal folderPath As String) As String
+        ' Not binds tighter than Or. With auto-generation on, "C:\Out" becomes "C:\Out\VMGtoEML2"
+        ' and "C:\" becomes "C:\VMGtoEML2".
+        If Not folderGene Or folderPath = "" Then
+            Return folderPath
+        ElseIf Right(folderPath, 1) = "\" Then
+            Return folderPath & "VMGtoEML2"
+        Else
+            Return folderPath & "\" & "VMGtoEML2"
+        End If
+    End Function
 
     Public Sub toolbarName2Set()
         toolbarName2(0) = "ｲﾝﾎﾟｰﾄ"
