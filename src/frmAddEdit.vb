@@ -58,7 +58,8 @@ Public Class frmAddEdit
         Dim AddressCol2 As String = VB.GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Settings", "AddressCol2", "")
 
         ' Y is read only when X is present; the close handler always writes the two together.
-        If x <> "" Then Me.Location = New System.Drawing.Point(CInt(x), CInt(y))
+        ' The stored place holds only if the form is not centred on its parent after Load.
+        If x <> "" Then Me.StartPosition = FormStartPosition.Manual : Me.Location = New System.Drawing.Point(CInt(x), CInt(y))
         If nHeight <> "" Then Me.Height = CInt(nHeight)
         If wWidth <> "" Then Me.Width = CInt(wWidth)
 
