@@ -28,9 +28,15 @@ Partial Class frmMain
         Me.アドレス帳AToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.終了XToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Txt_input = New System.Windows.Forms.TextBox()
+        Me.BtnInput = New System.Windows.Forms.Button()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Txt_output = New System.Windows.Forms.TextBox()
+        Me.BtnOutput = New System.Windows.Forms.Button()
+        Me.BtnRun = New System.Windows.Forms.Button()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -77,6 +83,31 @@ Partial Class frmMain
         Me.終了XToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
         Me.終了XToolStripMenuItem.Text = "終了(&X)"
         '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(12, 36)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(65, 12)
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "入力フォルダ"
+        '
+        'Txt_input
+        '
+        Me.Txt_input.Location = New System.Drawing.Point(12, 52)
+        Me.Txt_input.Name = "Txt_input"
+        Me.Txt_input.Size = New System.Drawing.Size(300, 19)
+        Me.Txt_input.TabIndex = 2
+        '
+        'BtnInput
+        '
+        Me.BtnInput.Location = New System.Drawing.Point(318, 50)
+        Me.BtnInput.Name = "BtnInput"
+        Me.BtnInput.Size = New System.Drawing.Size(54, 23)
+        Me.BtnInput.TabIndex = 3
+        Me.BtnInput.Text = "参照"
+        Me.BtnInput.UseVisualStyleBackColor = True
+        '
         'Label2
         '
         Me.Label2.AutoSize = True
@@ -93,13 +124,39 @@ Partial Class frmMain
         Me.Txt_output.Size = New System.Drawing.Size(300, 19)
         Me.Txt_output.TabIndex = 5
         '
+        'BtnOutput
+        '
+        Me.BtnOutput.Location = New System.Drawing.Point(318, 98)
+        Me.BtnOutput.Name = "BtnOutput"
+        Me.BtnOutput.Size = New System.Drawing.Size(54, 23)
+        Me.BtnOutput.TabIndex = 6
+        Me.BtnOutput.Text = "参照"
+        Me.BtnOutput.UseVisualStyleBackColor = True
+        '
+        'BtnRun
+        '
+        Me.BtnRun.Image = My.Resources.Resources.vmgtoeml
+        Me.BtnRun.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.BtnRun.Location = New System.Drawing.Point(292, 136)
+        Me.BtnRun.Name = "BtnRun"
+        Me.BtnRun.Size = New System.Drawing.Size(80, 28)
+        Me.BtnRun.TabIndex = 7
+        Me.BtnRun.Text = "実行"
+        Me.BtnRun.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.BtnRun.UseVisualStyleBackColor = True
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(384, 176)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Txt_input)
+        Me.Controls.Add(Me.BtnInput)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Txt_output)
+        Me.Controls.Add(Me.BtnOutput)
+        Me.Controls.Add(Me.BtnRun)
         Me.Controls.Add(Me.MenuStrip1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MainMenuStrip = Me.MenuStrip1
@@ -119,7 +176,13 @@ Partial Class frmMain
     Friend WithEvents アドレス帳AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents 終了XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Txt_input As System.Windows.Forms.TextBox
+    Friend WithEvents BtnInput As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Txt_output As System.Windows.Forms.TextBox
+    Friend WithEvents BtnOutput As System.Windows.Forms.Button
+    Friend WithEvents BtnRun As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 End Class

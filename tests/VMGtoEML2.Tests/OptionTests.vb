@@ -51,12 +51,12 @@ Public Class OptionTests
                       For Each value As String In {"0", "51", "x"}
                           Dim message As String = ""
                           Answer("MessageBoxForm", Sub(m)
-                                                       message = m.Controls.OfType(Of Label)().Select(Function(l) l.Text).FirstOrDefault() & m.Text
+                                                       message = MessageText(m) & m.Text
                                                        Click(m, "OK")
                                                    End Sub)
                           opt.txtSubjectByte.Text = value
                           opt.btnDo.PerformClick()
-                          Assert.Equal("エラー", message.Substring(message.Length - 3))
+                          Assert.Equal("1 ～ 50の間で設定して下さい．．．　　エラー", message)
                           Assert.Equal("", GetSetting("VMGtoEML2", "Option", "SubjectByte", ""))
                       Next
                       For Each value As String In {"1", "50"}

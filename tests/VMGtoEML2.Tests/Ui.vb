@@ -15,7 +15,7 @@ Friend Module Ui
 
     ''' <summary>Runs act on the next shown window of the named type once it opens.</summary>
     Friend Sub Answer(ByVal typeName As String, ByVal act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
+        Dim t As New Timer With {.Interval = 1}
         pending += 1
         AddHandler t.Tick, Sub()
                                Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.GetType().Name = typeName AndAlso x.Visible)
@@ -44,6 +44,11 @@ Friend Module Ui
         f.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
     End Sub
 
+    ''' <summary>The text of a message box, which Mono draws rather than putting in a label.</summary>
+    Friend Function MessageText(ByVal m As Form) As String
+        Return CStr(m.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m))
+    End Function
+
     ''' <summary>Raises a protected On... event method of a control, as a mouse or key would.</summary>
     Friend Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
         c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
@@ -55,13 +60,14 @@ Friend Module Ui
         Return d
     End Function
 
-    ''' <summary>Shows the main window with no stored settings and a new, empty program folder.</summary>
+    ''' <summary>Shows the main window with no stored settings, so the default options, and a new, empty program folder.</summary>
     Friend Sub ShowMain()
         Try
             DeleteSetting("VMGtoEML2")
         Catch ex As ArgumentException
         End Try
         If Not frm1.Visible Then frm1.Show()
+        OptionLoad()
         AppPath = NewFolder()
     End Sub
 
