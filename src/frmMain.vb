@@ -125,6 +125,7 @@ Public Class frmMain
     Private Sub EmlWrite(ByVal headers As List(Of String), ByVal body As List(Of String), ByVal emlPath As String)
         Dim i As Integer
         Dim isSms As Boolean = False
+        ' The blank Subject line's index; -1 when there is none, -2 when the Subject is not blank.
         Dim subjectIndex As Integer = -1
         Dim mailDate As String = ""
 
