@@ -233,7 +233,7 @@ Public Class frmAddEdit
                 ' The name key is compared case-insensitively, but the TEL/EMAIL keys below must
                 ' match exactly. Name parts are joined with no separator, e.g. "A;B;;;" gives
                 ' "AB".
-                If strKey.ToUpper = "N;CHARSET=SHIFT_JIS" Then
+                If strKey.ToUpper = "N;CHARSET=SHIFT_JIS" Or strKey.ToUpper = "N" Then
                     elm = Split(strValue, ";")
                     ' strView keeps this name for every following line until the next N line, so a
                     ' card's numbers and addresses are filed under the most recent name.

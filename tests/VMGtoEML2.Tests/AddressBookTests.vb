@@ -26,17 +26,18 @@ Public Class AddressBookTests
         Dim vcf As String = Path.Combine(AppPath, "card.vcf")
         File.WriteAllLines(vcf, New String() {"BEGIN:VCARD", "VERSION:2.1", "N;CHARSET=SHIFT_JIS:山田;花子;;;",
             "TEL;CELL:09011112222", "TEL;HOME:0312345678", "TEL;WORK:08012345678", "EMAIL;INTERNET:hanako@example.ne.jp",
-            "EMAIL;INTERNET:", "END:VCARD", "BEGIN:VCARD", "n;charset=shift_jis:鈴木;一郎;;;", "EMAIL;CELL:ichiro@ezweb.ne.jp", "END:VCARD"}, ShiftJis)
+            "EMAIL;INTERNET:", "END:VCARD", "BEGIN:VCARD", "n;charset=shift_jis:鈴木;一郎;;;", "EMAIL;CELL:ichiro@ezweb.ne.jp", "END:VCARD",
+            "BEGIN:VCARD", "N:佐藤;次郎;;;", "TEL;CELL:07011112222", "END:VCARD"}, ShiftJis)
         frm1.OpenFileDialog1.FileName = vcf
         InAddressBook(Sub(book)
                           For i As Integer = 1 To 2
                               Answer("DialogForm", Sub(d) Click(d, "Open"))
                               book.ToolStripButton1.PerformClick()
                           Next
-                          Assert.Equal(New String() {"山田花子,09011112222", "山田花子,08012345678", "山田花子,hanako@example.ne.jp", "鈴木一郎,ichiro@ezweb.ne.jp"}, Rows(book))
-                          Assert.Equal(New Integer() {8, 8, 9, 8}, book.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.ImageIndex).ToArray())
-                          Assert.True(book.ListView1.Items(3).Selected)
-                          Assert.Equal("4 件　　", book.ToolStripStatusLabel2.Text)
+                          Assert.Equal(New String() {"山田花子,09011112222", "山田花子,08012345678", "山田花子,hanako@example.ne.jp", "鈴木一郎,ichiro@ezweb.ne.jp", "佐藤次郎,07011112222"}, Rows(book))
+                          Assert.Equal(New Integer() {8, 8, 9, 8, 8}, book.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.ImageIndex).ToArray())
+                          Assert.True(book.ListView1.Items(4).Selected)
+                          Assert.Equal("5 件　　", book.ToolStripStatusLabel2.Text)
                           Answer("MessageBoxForm", Sub(m) Click(m, "No"))
                           book.Close()
                       End Sub)
