@@ -360,7 +360,7 @@ AAAAAAAAAAAA:
 
     Private Sub 修正EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修正EToolStripMenuItem.Click, 修正EToolStripMenuItem1.Click
         Me.ToolStripStatusLabel1.Text = ""
-        If Me.ListView1.Items.Count = 0 Then Exit Sub
+        If Me.ListView1.FocusedItem Is Nothing Then Exit Sub
         addExecMode = "edit"
         ' The edit applies to the focused row, not to the selection.
         addExecName = Me.ListView1.FocusedItem.SubItems(1).Text

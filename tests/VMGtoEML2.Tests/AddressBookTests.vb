@@ -30,15 +30,17 @@ Public Class AddressBookTests
             "BEGIN:VCARD", "N:佐藤;次郎;;;", "TEL;CELL:07011112222", "END:VCARD"}, ShiftJis)
         frm1.OpenFileDialog1.FileName = vcf
         InAddressBook(Sub(book)
+                          Answer("MessageBoxForm", Sub(m) Click(m, "No"))
                           For i As Integer = 1 To 2
                               Answer("DialogForm", Sub(d) Click(d, "Open"))
                               book.ToolStripButton1.PerformClick()
                           Next
+                          ' No row is focused after an import into an empty list, so edit does nothing.
+                          book.ToolStripButton4.PerformClick()
                           Assert.Equal(New String() {"山田花子,09011112222", "山田花子,08012345678", "山田花子,hanako@example.ne.jp", "鈴木一郎,ichiro@ezweb.ne.jp", "佐藤次郎,07011112222"}, Rows(book))
                           Assert.Equal(New Integer() {8, 8, 9, 8, 8}, book.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.ImageIndex).ToArray())
                           Assert.True(book.ListView1.Items(4).Selected)
                           Assert.Equal("5 件　　", book.ToolStripStatusLabel2.Text)
-                          Answer("MessageBoxForm", Sub(m) Click(m, "No"))
                           book.Close()
                       End Sub)
     End Sub
