@@ -116,7 +116,7 @@ Public Class frmAddEdit
                 ' Blank lines and lines starting with "#" are skipped, and idx counts only added
                 ' rows, so it always indexes the row just added.
                 If strLine <> "" And Mid$(CStr(strLine), 1, 1) <> "#" Then
-                    elm = Split(strLine, ",")
+                    elm = Split(strLine, ",", 2)
                     Me.ListView1.Items.Add(New ListViewItem(New String() {""}))
                     ' The file holds one entry per line as "address,name", so field 1 goes to the
                     ' name column and field 0 to the address column; the save handler writes them

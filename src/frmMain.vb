@@ -56,7 +56,7 @@ Public Class frmMain
             For Each strLine As String In File.ReadAllLines(strPath, Encoding.GetEncoding(932))
                 If strLine <> "" And Mid$(strLine, 1, 1) <> "#" Then
                     AddressTbl.Add(Split(strLine, ",")(0))
-                    NameTbl.Add(Split(strLine, ",")(1))
+                    NameTbl.Add(Split(strLine, ",", 2)(1))
                 End If
             Next
         End If

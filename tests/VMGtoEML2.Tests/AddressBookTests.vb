@@ -2,9 +2,9 @@ Public Class AddressBookTests
     <Fact>
     Public Sub OpensWithTheEntriesOfAddressTxtAndTheirTypes()
         ShowMain()
-        WriteAddressBook("# address,name", "", "09011112222,山田花子", "taro@docomo.ne.jp,山田太郎", "hanako@example.ne.jp,山田花子", "unknown,不明")
+        WriteAddressBook("# address,name", "", "09011112222,山田花子", "taro@docomo.ne.jp,山田,太郎", "hanako@example.ne.jp,山田花子", "unknown,不明")
         InAddressBook(Sub(book)
-                          Assert.Equal(New String() {"山田花子,09011112222", "山田太郎,taro@docomo.ne.jp", "山田花子,hanako@example.ne.jp", "不明,unknown"}, Rows(book))
+                          Assert.Equal(New String() {"山田花子,09011112222", "山田,太郎,taro@docomo.ne.jp", "山田花子,hanako@example.ne.jp", "不明,unknown"}, Rows(book))
                           Dim items = book.ListView1.Items.Cast(Of ListViewItem)()
                           Assert.Equal(New String() {"cell", "cell", "email", ""}, items.Select(Function(i) i.SubItems(3).Text).ToArray())
                           Assert.Equal(New Integer() {8, 8, 9, -1}, items.Select(Function(i) i.ImageIndex).ToArray())

@@ -57,10 +57,10 @@ Public Class ConvertTests
     <Fact>
     Public Sub AddressesGetNamesOnlyWithAddressEditOnAndOnlyWhenKnown()
         ShowMain()
-        WriteAddressBook("hanako@example.ne.jp,山田花子")
+        WriteAddressBook("hanako@example.ne.jp,山田,花子")
         Dim input As String = NewFolder()
         WriteVmg(Path.Combine(input, "a.vmg"), {"From: Hanako <hanako@example.ne.jp>", "To: taro@example.com", "Subject: x", "", "y"})
-        For Each c In {New With {.Edit = "1", .From = "From: 山田花子 <hanako@example.ne.jp>"}, New With {.Edit = "0", .From = "From: Hanako <hanako@example.ne.jp>"}}
+        For Each c In {New With {.Edit = "1", .From = "From: 山田,花子 <hanako@example.ne.jp>"}, New With {.Edit = "0", .From = "From: Hanako <hanako@example.ne.jp>"}}
             Dim output As String = NewFolder()
             optAddressEdit = c.Edit
             Run(input, output)
