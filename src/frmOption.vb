@@ -1,4 +1,6 @@
 Public Class frmOption
+    ' Set when btnDo_Click refuses the subject length, so that OK keeps the form open.
+    Private subjectByteRefused As Boolean
 
     Private Sub frmOption_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Rereads the stored values so the opt variables match what Apply or OK last saved. Cancel
@@ -82,9 +84,11 @@ Public Class frmOption
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
-        ' A rejected subject length makes btnDo_Click exit before saving, but the form still
-        ' closes, so the edits are lost.
+        ' A rejected subject length makes btnDo_Click exit before saving; the form then stays
+        ' open, so the edits are not lost.
+        subjectByteRefused = False
         Call btnDo_Click(sender, e)
+        If subjectByteRefused Then Exit Sub
         Me.Close()
     End Sub
 
@@ -102,6 +106,7 @@ Public Class frmOption
             If lSubjectByte < 1 Or lSubjectByte > 50 Then
                 MessageBox.Show("1 ～ 50の間で設定して下さい．．．　　", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 txtSubjectByte.Focus()
+                subjectByteRefused = True
                 Exit Sub
             End If
         End If

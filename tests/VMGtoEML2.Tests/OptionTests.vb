@@ -59,6 +59,9 @@ Public Class OptionTests
                           Assert.Equal("1 ～ 50の間で設定して下さい．．．　　エラー", message)
                           Assert.Equal("", GetSetting("VMGtoEML2", "Option", "SubjectByte", ""))
                       Next
+                      Answer("MessageBoxForm", Sub(m) Click(m, "OK"))
+                      opt.btnOk.PerformClick()
+                      Assert.True(opt.Visible)
                       For Each value As String In {"1", "50"}
                           opt.txtSubjectByte.Text = value
                           opt.btnDo.PerformClick()
