@@ -22,9 +22,9 @@ Public Class frmOption
             AddressEdit.Checked = False
         End If
 
+        txtSubjectByte.Text = optSubjectByte
         If optSubjectEdit = "1" Then
             SubjectEdit.Checked = True
-            txtSubjectByte.Text = optSubjectByte
 
             If optSubjectType = "1" Then
                 Me.Option1.Checked = True
@@ -130,8 +130,7 @@ Public Class frmOption
         End If
 
         ' Saved even when SubjectEdit is unchecked, when the 1 to 50 check above has not run. The
-        ' text box then still holds its designer default, because Load only fills it when
-        ' SubjectEdit is on.
+        ' text box holds the stored value unless it was edited, as Load fills it in either way.
         SaveSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectByte", txtSubjectByte.Text)
 
         If FolderGene.Checked Then
