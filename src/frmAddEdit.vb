@@ -109,36 +109,39 @@ Public Class frmAddEdit
 
             Me.ListView1.BeginUpdate()
             Dim idx As Object = 0
-            Do While sr.Peek() > -1
-                Dim strLine
-                Dim elm
-                strLine = sr.ReadLine()
-                ' Blank lines and lines starting with "#" are skipped, and idx counts only added
-                ' rows, so it always indexes the row just added.
-                If strLine <> "" And Mid$(CStr(strLine), 1, 1) <> "#" Then
-                    elm = Split(strLine, ",", 2)
-                    Me.ListView1.Items.Add(New ListViewItem(New String() {""}))
-                    ' The file holds one entry per line as "address,name", so field 1 goes to the
-                    ' name column and field 0 to the address column; the save handler writes them
-                    ' back in that order.
-                    Me.ListView1.Items.Item(idx).SubItems.Add(elm(1))
-                    Me.ListView1.Items.Item(idx).SubItems.Add(elm(0))
-                    Dim adrType As String
-                    adrType = addTypeGet(elm(0))
-                    If adrType = "cell" Then
-                        Me.ListView1.Items.Item(idx).SubItems.Add("cell")
-                        Me.ListView1.Items.Item(Me.ListView1.Items.Count - 1).ImageIndex = 8
-                    ElseIf adrType = "email" Then
-                        Me.ListView1.Items.Item(idx).SubItems.Add("email")
-                        Me.ListView1.Items.Item(Me.ListView1.Items.Count - 1).ImageIndex = 9
-                    Else
-                        Me.ListView1.Items.Item(idx).SubItems.Add("")
+            Try
+                Do While sr.Peek() > -1
+                    Dim strLine
+                    Dim elm
+                    strLine = sr.ReadLine()
+                    ' Blank lines and lines starting with "#" are skipped, and idx counts only added
+                    ' rows, so it always indexes the row just added.
+                    If strLine <> "" And Mid$(CStr(strLine), 1, 1) <> "#" Then
+                        elm = Split(strLine, ",", 2)
+                        Me.ListView1.Items.Add(New ListViewItem(New String() {""}))
+                        ' The file holds one entry per line as "address,name", so field 1 goes to the
+                        ' name column and field 0 to the address column; the save handler writes them
+                        ' back in that order.
+                        Me.ListView1.Items.Item(idx).SubItems.Add(elm(1))
+                        Me.ListView1.Items.Item(idx).SubItems.Add(elm(0))
+                        Dim adrType As String
+                        adrType = addTypeGet(elm(0))
+                        If adrType = "cell" Then
+                            Me.ListView1.Items.Item(idx).SubItems.Add("cell")
+                            Me.ListView1.Items.Item(Me.ListView1.Items.Count - 1).ImageIndex = 8
+                        ElseIf adrType = "email" Then
+                            Me.ListView1.Items.Item(idx).SubItems.Add("email")
+                            Me.ListView1.Items.Item(Me.ListView1.Items.Count - 1).ImageIndex = 9
+                        Else
+                            Me.ListView1.Items.Item(idx).SubItems.Add("")
+                        End If
+                        idx += 1
                     End If
-                    idx += 1
-                End If
-            Loop
-            sr.Close()
-            Me.ListView1.EndUpdate()
+                Loop
+            Finally
+                sr.Close()
+                Me.ListView1.EndUpdate()
+            End Try
 
             If Me.ListView1.Items.Count > 0 Then
                 Me.ListView1.Items(0).Selected = True
