@@ -309,6 +309,7 @@ AAAAAAAAAAAA:
         ' After an import the last row is selected and scrolled into view; new rows are appended
         ' at the end.
         If Me.ListView1.Items.Count > 0 Then
+            Me.ListView1.SelectedItems.Clear()
             Me.ListView1.Items(Me.ListView1.Items.Count - 1).Selected = True
             Me.ListView1.EnsureVisible(Me.ListView1.SelectedItems(0).Index)
         End If
