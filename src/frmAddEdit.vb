@@ -395,10 +395,13 @@ AAAAAAAAAAAA:
         Me.ListView1.EnsureVisible(lq.Index)
 
         Dim strBa As String = addTypeGet(addExecAddress)
+        lq.SubItems(3).Text = strBa
         If strBa = "cell" Then
             lq.ImageIndex = 8
         ElseIf strBa = "email" Then
             lq.ImageIndex = 9
+        Else
+            lq.ImageIndex = -1
         End If
         Me.ListView1.EndUpdate()
 
