@@ -280,7 +280,7 @@ Public Class frmAddEdit
                     ' An entry with the same name and address is skipped. The check also covers
                     ' entries added earlier in this import.
                     For Each lq In Me.ListView1.Items
-                        If CStr(lq.SubItems(1).Text) = strView And CStr(lq.SubItems(2).Text) = strValue Then GoTo AAAAAAAAAAAA
+                        If CStr(lq.SubItems(1).Text) = strView And CStr(lq.SubItems(2).Text) = strValue Then GoTo NextLine
                     Next lq
 
                     ' The type text goes into the hidden column 3 so that sorting on the icon
@@ -300,7 +300,7 @@ Public Class frmAddEdit
                 End If
             End If
 
-AAAAAAAAAAAA:
+NextLine:
 
         Loop
         sr.Close()
