@@ -207,7 +207,7 @@ Public Class frmAddEdit
         Dim filPath As String
         Dim strLine As String
         Dim elm, elmX
-        Dim flgx As Boolean
+        Dim flgImport As Boolean
         Dim lq As ListViewItem
 
 
@@ -225,7 +225,7 @@ Public Class frmAddEdit
         Dim sr As StreamReader = New StreamReader(filPath, System.Text.Encoding.GetEncoding(932))
         Do While sr.Peek() > -1
             strLine = sr.ReadLine()
-            flgx = False
+            flgImport = False
             If strLine = "" Or InStr(1, strLine, ":") = 0 Then
             Else
                 ' Only the text between the first and second colon is used as the value.
@@ -248,33 +248,33 @@ Public Class frmAddEdit
 
                 If strKey = "TEL;CELL" Then
                     '携帯の電話番号だった場合
-                    flgx = True
+                    flgImport = True
                 End If
                 If strKey = "EMAIL;INTERNET" And strValue <> "" Then
                     '携帯のアドレスだった場合
-                    flgx = True
+                    flgImport = True
                 End If
                 If strKey = "EMAIL;CELL" And strValue <> "" Then
                     '携帯のアドレスだった場合
-                    flgx = True
+                    flgImport = True
                 End If
                 If strKey = "TEL;PREF;CELL" Then
                     '携帯の電話番号だった場合
-                    flgx = True
+                    flgImport = True
                 End If
                 If strKey = "EMAIL;PREF;CELL" Then
                     '携帯のアドレスだった場合
-                    flgx = True
+                    flgImport = True
                 End If
 
                 ' Any field whose value contains a mobile number is imported, whatever its key.
                 If Regex.IsMatch(strValue, "090\d{8}", RegexOptions.Compiled) Or Regex.IsMatch(strValue, "080\d{8}", RegexOptions.Compiled) _
                     Or Regex.IsMatch(strValue, "070\d{8}", RegexOptions.Compiled) Then
                     ''携帯の電話番号仮想アドレスの場合
-                    flgx = True
+                    flgImport = True
                 End If
 
-                If flgx = False Then
+                If flgImport = False Then
                 Else
 
                     ' An entry with the same name and address is skipped. The check also covers
@@ -287,12 +287,12 @@ Public Class frmAddEdit
                     ' column works for imported rows.
                     lq = Me.ListView1.Items.Add(New ListViewItem(New String() {"", strView, strValue, addTypeGet(strValue)}))
                     If Me.ListView1.Items.Count > 0 Then
-                        Dim strBa As String = addTypeGet(strValue)
-                        If strBa = "cell" Then
+                        Dim adrType As String = addTypeGet(strValue)
+                        If adrType = "cell" Then
                             ' Image 8 marks "cell" and 9 marks "email"; ImageList1 must keep these
                             ' positions.
                             lq.ImageIndex = 8
-                        ElseIf strBa = "email" Then
+                        ElseIf adrType = "email" Then
                             lq.ImageIndex = 9
                         End If
                     End If
@@ -349,10 +349,10 @@ NextLine:
         lq = Me.ListView1.Items.Add(New ListViewItem(New String() {"", addExecName, addExecAddress, addTypeGet(addExecAddress)}))
         lq.Selected = True
         Me.ListView1.EnsureVisible(lq.Index)
-        Dim strBa As String = addTypeGet(addExecAddress)
-        If strBa = "cell" Then
+        Dim adrType As String = addTypeGet(addExecAddress)
+        If adrType = "cell" Then
             lq.ImageIndex = 8
-        ElseIf strBa = "email" Then
+        ElseIf adrType = "email" Then
             lq.ImageIndex = 9
         End If
         lq.Focused = True
@@ -394,11 +394,11 @@ NextLine:
         lq.Focused = True
         Me.ListView1.EnsureVisible(lq.Index)
 
-        Dim strBa As String = addTypeGet(addExecAddress)
-        lq.SubItems(3).Text = strBa
-        If strBa = "cell" Then
+        Dim adrType As String = addTypeGet(addExecAddress)
+        lq.SubItems(3).Text = adrType
+        If adrType = "cell" Then
             lq.ImageIndex = 8
-        ElseIf strBa = "email" Then
+        ElseIf adrType = "email" Then
             lq.ImageIndex = 9
         Else
             lq.ImageIndex = -1
@@ -408,21 +408,21 @@ NextLine:
     End Sub
 
     Private Sub 削除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 削除DToolStripMenuItem.Click, 削除DToolStripMenuItem1.Click
-        Dim sgx As Integer
+        Dim firstIndex As Integer
 
 
         Me.ToolStripStatusLabel1.Text = ""
 
-        ' sgx becomes the first selected index, or stays 0 when nothing is selected, so the cursor
+        ' firstIndex becomes the first selected index, or stays 0 when nothing is selected, so the cursor
         ' can return to the same position after deletion.
-        For Each sgx In Me.ListView1.SelectedIndices
-            If sgx > 0 Then
-                sgx = sgx
+        For Each firstIndex In Me.ListView1.SelectedIndices
+            If firstIndex > 0 Then
+                firstIndex = firstIndex
             Else
-                sgx = 0
+                firstIndex = 0
             End If
             Exit For
-        Next sgx
+        Next firstIndex
 
         Me.ListView1.BeginUpdate()
 
@@ -440,10 +440,10 @@ NextLine:
 
         ' This clamps the position to the new last row. For example, deleting row 4 of 5 leaves 4
         ' rows, so row 3 is selected.
-        If sgx >= Me.ListView1.Items.Count - 1 Then sgx = Me.ListView1.Items.Count - 1
+        If firstIndex >= Me.ListView1.Items.Count - 1 Then firstIndex = Me.ListView1.Items.Count - 1
         If Me.ListView1.Items.Count > 0 Then
-            Me.ListView1.Items(sgx).Selected = True
-            Me.ListView1.Items(sgx).Focused = True
+            Me.ListView1.Items(firstIndex).Selected = True
+            Me.ListView1.Items(firstIndex).Focused = True
             Me.ListView1.Focus()
             Me.ListView1.EnsureVisible(Me.ListView1.SelectedItems(0).Index)
         End If
