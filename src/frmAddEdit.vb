@@ -413,14 +413,9 @@ NextLine:
 
         Me.ToolStripStatusLabel1.Text = ""
 
-        ' firstIndex becomes the first selected index, or stays 0 when nothing is selected, so the cursor
-        ' can return to the same position after deletion.
+        ' firstIndex becomes the first selected index, or stays 0 when nothing is selected, so the
+        ' cursor can return to the same position after deletion.
         For Each firstIndex In Me.ListView1.SelectedIndices
-            If firstIndex > 0 Then
-                firstIndex = firstIndex
-            Else
-                firstIndex = 0
-            End If
             Exit For
         Next firstIndex
 
