@@ -32,7 +32,7 @@ Public Class frmAddEdit
         ' EditFlag 1 means unsaved changes. Saving resets it to 0, so the Close call after Yes
         ' does not ask again. Cancel or the close box keeps the window open.
         If Me.EditFlag = 1 Then
-            Select Case MsgBox("データが更新されています。" & Chr(13) & "保存しますか？", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "確認")
+            Select Case MsgBox("データが更新されています。" & vbCr & "保存しますか？", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "確認")
                 Case MsgBoxResult.Yes
                     Call 保存SToolStripMenuItem_Click(sender, e)
                     Me.Close()
@@ -108,7 +108,7 @@ Public Class frmAddEdit
             Dim sr As StreamReader = New StreamReader(strPath, System.Text.Encoding.GetEncoding(932))
 
             Me.ListView1.BeginUpdate()
-            Dim idx As Object = 0
+            Dim idx As Integer = 0
             Try
                 Do While sr.Peek() > -1
                     Dim strLine
@@ -128,10 +128,10 @@ Public Class frmAddEdit
                         adrType = addTypeGet(elm(0))
                         If adrType = "cell" Then
                             Me.ListView1.Items.Item(idx).SubItems.Add("cell")
-                            Me.ListView1.Items.Item(Me.ListView1.Items.Count - 1).ImageIndex = 8
+                            Me.ListView1.Items.Item(idx).ImageIndex = 8
                         ElseIf adrType = "email" Then
                             Me.ListView1.Items.Item(idx).SubItems.Add("email")
-                            Me.ListView1.Items.Item(Me.ListView1.Items.Count - 1).ImageIndex = 9
+                            Me.ListView1.Items.Item(idx).ImageIndex = 9
                         Else
                             Me.ListView1.Items.Item(idx).SubItems.Add("")
                         End If
@@ -280,7 +280,7 @@ Public Class frmAddEdit
                     ' An entry with the same name and address is skipped. The check also covers
                     ' entries added earlier in this import.
                     For Each lq In Me.ListView1.Items
-                        If CStr(lq.SubItems(1).Text) = strView And CStr(lq.SubItems(2).Text) = strValue Then GoTo NextLine
+                        If lq.SubItems(1).Text = strView And lq.SubItems(2).Text = strValue Then GoTo NextLine
                     Next lq
 
                     ' The type text goes into the hidden column 3 so that sorting on the icon
