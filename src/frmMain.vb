@@ -55,8 +55,9 @@ Public Class frmMain
         If optAddressEdit = "1" And File.Exists(strPath) Then
             For Each strLine As String In File.ReadAllLines(strPath, Encoding.GetEncoding(932))
                 If strLine <> "" And Mid$(strLine, 1, 1) <> "#" Then
-                    AddressTbl.Add(Split(strLine, ",")(0))
-                    NameTbl.Add(Split(strLine, ",", 2)(1))
+                    Dim elm As String() = Split(strLine, ",", 2)
+                    AddressTbl.Add(elm(0))
+                    NameTbl.Add(elm(1))
                 End If
             Next
         End If
