@@ -3,14 +3,9 @@ Public Class frmOption
     Private subjectByteRefused As Boolean
 
     Private Sub frmOption_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        ' Rereads the stored values so the opt variables match what Apply or OK last saved. Cancel
-        ' leaves them at the stored values.
-        optAddressEdit = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "AddressEdit", "")
-        optSubjectEdit = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectEdit", "")
-        optSubjectType = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectType", "")
-        optSubjectByte = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "SubjectByte", "")
-        optFolderGene = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderGene", "")
-        optFolderPath = GetSetting(System.Reflection.Assembly.GetExecutingAssembly().GetName().Name, "Option", "FolderPath", "")
+        ' Rereads the stored values, or the defaults where nothing is stored yet, so the opt
+        ' variables match what Apply or OK last saved. Cancel leaves them at those values.
+        Call OptionLoad()
     End Sub
 
     Private Sub frmOption_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

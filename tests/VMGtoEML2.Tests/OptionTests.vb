@@ -9,6 +9,8 @@ Public Class OptionTests
     Public Sub ShowsDefaultsStoresOnOkKeepsThemOverARestartAndCancelStoresNothing()
         ShowMain()
         Dim folder As String = NewFolder()
+        InOptions(Sub(opt) opt.btnCancel.PerformClick())
+        Assert.True(optAddressEdit = "1" And optSubjectEdit = "1")
         InOptions(Sub(opt)
                       Assert.True(opt.AddressEdit.Checked And opt.SubjectEdit.Checked And opt.Option2.Checked And opt.FolderGene.Checked)
                       Assert.False(opt.FolderPath.Checked Or opt.Option1.Checked Or opt.txtFolderPath.Enabled)
